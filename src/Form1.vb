@@ -70,8 +70,8 @@ Public Class Form1
         Dim strMsg, strNo, strSmsCenter As String
         Dim timeRecv As Date
         Dim nIndex As Integer
-        ' CInt raises an exception if the index box is empty or not a number.
-        If (Axalasunsms1.ReadMsgByIndex(CInt(txtIndex.Text), strNo, strMsg, strSmsCenter, timeRecv, nIndex) = 0) Then
+        ' Val gives 0 for an empty or non-numeric index box, an index that holds no message.
+        If (Axalasunsms1.ReadMsgByIndex(Val(txtIndex.Text), strNo, strMsg, strSmsCenter, timeRecv, nIndex) = 0) Then
             txtFromNo.Text = strNo
             txtSendTime.Text = timeRecv
             txtReadCon.Text = strMsg

@@ -105,7 +105,7 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ReadByIndexFillsFieldsAndMissingIndexLeavesThem()
+    Public Sub ReadByIndexFillsFieldsAndMissingOrEmptyIndexLeavesThem()
         WriteSim(1, "13900000001", "+8613800100500", "first")
         WriteSim(2, "13900000002", "+8613800100500", "second", "line two")
         Connect("1")
@@ -115,6 +115,8 @@ Public Class Form1Tests
         Assert.Equal("second" & vbCrLf & "line two", Find("txtReadCon").Text)
         Assert.NotEqual("", Find("txtSendTime").Text)
         Find("txtIndex").Text = "3"
+        Click("cmdRead")
+        Find("txtIndex").Text = ""
         Click("cmdRead")
         Assert.Equal("13900000002", Find("txtFromNo").Text)
         Assert.Equal("second" & vbCrLf & "line two", Find("txtReadCon").Text)
